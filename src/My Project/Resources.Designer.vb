@@ -1,0 +1,20 @@
+Namespace My.Resources
+    Friend Module Resources
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("ConstructPluginCreator.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property stars() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("stars"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
