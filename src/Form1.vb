@@ -274,10 +274,10 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Turns masked text into a number. Digits before the first ',' form the whole part and digits
-    ''' after it the fraction. A '-' counts only as the first character, and every other character,
-    ''' such as '+' or a space, is skipped. Example: "01,000" gives 0*10 + 1*1 + 0*0.1 + 0*0.01 +
-    ''' 0*0.001 = 1, and "-12,5" gives -12.5.
+    ''' Turns masked text into a number. Digits before the first ',' or '.' form the whole part and
+    ''' digits after it the fraction. A '-' counts only as the first character, and every other
+    ''' character, such as '+' or a space, is skipped. Example: "01,000" and "01.000" give 0*10 +
+    ''' 1*1 + 0*0.1 + 0*0.01 + 0*0.001 = 1, and "-12,5" gives -12.5.
     ''' </summary>
     Function StringToInt(ByVal Text As String)
         Dim store(20) As Integer
@@ -300,7 +300,7 @@ Public Class Form1
                 store(count) = code - 48
                 count += 1
             End If
-            If code = 44 Then
+            If code = 44 Or code = 46 Then ' , or .
                 comma = True
             End If
         Next

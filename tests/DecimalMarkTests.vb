@@ -1,0 +1,27 @@
+Public Class DecimalMarkTests
+    <Fact>
+    Public Sub StringToIntReadsCommaOrPointSignsAndWholeNumbers()
+        Dim form As New Form1()
+        Assert.Equal(12.5, form.StringToInt("+012,50"))
+        Assert.Equal(12.5, form.StringToInt("+012.50"))
+        Assert.Equal(1.0, form.StringToInt("01.000"))
+        Assert.Equal(-0.25, form.StringToInt("-0.250"))
+        Assert.Equal(12.0, form.StringToInt("1-2"))
+        Assert.Equal(7.5, form.StringToInt("+ 7.5"))
+        Assert.Equal(50.0, form.StringToInt("0050"))
+        form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PluginCarriesFractionsOfWaypointsAndLaunchFactor()
+        Using window As New Window()
+            window.Form.TextBox10.Text = "FedStarbase"
+            window.Form.TextBox11.Text = "Federation"
+            window.Accept("+012.50", "-003.25", "+000.00", "+0.500", "-0.125", "+0.000", "+0.000", "+0.000", "+1.000")
+            window.Form.CheckBox2.Checked = True
+            Dim plugin = window.CreatePlugin()
+            Assert.Contains("{'PosX' : 12.5, 'PosY' : -3.25, 'PosZ' : 0, 'FwdX' : 0.5, 'FwdY' : -0.125, 'FwdZ' : 0, 'UpX' : 0, 'UpY' : 0, 'UpZ' : 1},", plugin)
+            Assert.Contains("iOnlyUndockWhenNeeded = 1" & Environment.NewLine, plugin)
+        End Using
+    End Sub
+End Class
