@@ -77,14 +77,12 @@ Public Class Form1
         End If
         MaskedTextBox11.Text = ProtectionShieldPowerPerSecond(NumericUpDown3.Value, 0)
         CheckBox3.Checked = ProtectionShieldPowerPerSecond(NumericUpDown3.Value, 1)
-        ' When the waypoint selector already stands at 1, changing its Maximum below leaves the
-        ' value as it is and fires no ValueChanged, so the fields are refreshed here.
-        If NumericUpDown1.Value = 1 Then
-            Call updatewaypoints()
-        End If
         ' One slot beyond the saved waypoints is left free for adding the next one; a dock with 2
         ' waypoints allows 1 to 3.
         NumericUpDown1.Maximum = NumWaypoints(NumericUpDown3.Value) + 1
+        ' Changing the Maximum fires no ValueChanged when the selector's value stays, so the fields
+        ' are always refreshed here for the chosen dock.
+        Call updatewaypoints()
     End Sub
 
 
