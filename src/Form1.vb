@@ -399,8 +399,8 @@ Public Class Form1
     ''' </summary>
     Private Sub convert_shiplist()
         Dim found, allowed As Boolean
-        found = False
         For i = 1 To NumDocks
+            found = False
             NumShips(i) = 0
             ship(i, NumShips(i)) = ""
             For j = 0 To Len(shiplist(i)) - 1
