@@ -15,8 +15,7 @@ Public Class DecimalMarkTests
     <Fact>
     Public Sub PluginCarriesFractionsOfWaypointsAndLaunchFactor()
         Using window As New Window()
-            window.Form.TextBox10.Text = "FedStarbase"
-            window.Form.TextBox11.Text = "Federation"
+            window.NameScriptAndRace()
             window.Accept("+012.50", "-003.25", "+000.00", "+0.500", "-0.125", "+0.000", "+0.000", "+0.000", "+1.000")
             window.Form.CheckBox2.Checked = True
             Dim plugin = window.CreatePlugin()

@@ -1,14 +1,9 @@
 Public Class PluginTests
-    Private Shared Sub Name(ByVal form As Form1)
-        form.TextBox10.Text = "FedStarbase"
-        form.TextBox11.Text = "Federation"
-    End Sub
-
     <Fact>
     Public Sub CreatePluginWritesABlockForEachDock()
         Using window As New Window()
             Dim form = window.Form
-            Name(form)
+            window.NameScriptAndRace()
             window.Accept("+001.00", "+002.00", "+003.00", "+0.000", "+1.000", "+0.000", "+0.000", "+0.000", "+1.000")
             Dim plugin = window.CreatePlugin()
             Assert.Contains("CONSTRUCT_SHIP = 'ships.FedStarbase'", plugin)
@@ -63,7 +58,7 @@ Public Class PluginTests
     Public Sub ShipListGivesOneNameEachAndExcludeModeRemovesThem()
         Using window As New Window()
             Dim form = window.Form
-            Name(form)
+            window.NameScriptAndRace()
             window.Accept("+001.00")
             form.TextBox12.Text = "Sovereign,  Galaxy," & vbCrLf & "Nebula,Akira"
             Dim plugin = window.CreatePlugin()
@@ -114,7 +109,7 @@ Public Class PluginTests
     Public Sub OptionBoxesEnableTheirFieldsAndPutTheirValuesInThePlugin()
         Using window As New Window()
             Dim form = window.Form
-            Name(form)
+            window.NameScriptAndRace()
             window.Accept("+001.00")
             form.CheckBox2.Checked = True
             form.CheckBox3.Checked = True

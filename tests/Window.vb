@@ -39,6 +39,12 @@ Public Class Window
         Return captions
     End Function
 
+    ''' <summary>Names the ship script and the race, as every plugin needs.</summary>
+    Public Sub NameScriptAndRace()
+        Form.TextBox10.Text = "FedStarbase"
+        Form.TextBox11.Text = "Federation"
+    End Sub
+
     ''' <summary>Fills the nine waypoint fields (position, forward, up) and presses Accept.</summary>
     Public Function Accept(ByVal ParamArray values() As String) As List(Of String)
         Dim fields() As MaskedTextBox = {Form.MaskedTextBox2, Form.MaskedTextBox3, Form.MaskedTextBox4, Form.MaskedTextBox5, Form.MaskedTextBox6, Form.MaskedTextBox7, Form.MaskedTextBox8, Form.MaskedTextBox9, Form.MaskedTextBox10}
