@@ -167,16 +167,17 @@ Public Class Form1
             write.Write("        Waypoints = [") : write.WriteLine()
             For y = 1 To NumWaypoints(x)
                 ' Waypoint values keep their fraction because they are concatenated straight from
-                ' the parser's result and never pass through z.
-                write.Write("                {'PosX' : " & StringToInt(Waypoints(x, y, 0)))
-                write.Write(", 'PosY' : " & StringToInt(Waypoints(x, y, 1)))
-                write.Write(", 'PosZ' : " & StringToInt(Waypoints(x, y, 2)))
-                write.Write(", 'FwdX' : " & StringToInt(Waypoints(x, y, 3)))
-                write.Write(", 'FwdY' : " & StringToInt(Waypoints(x, y, 4)))
-                write.Write(", 'FwdZ' : " & StringToInt(Waypoints(x, y, 5)))
-                write.Write(", 'UpX' : " & StringToInt(Waypoints(x, y, 6)))
-                write.Write(", 'UpY' : " & StringToInt(Waypoints(x, y, 7)))
-                write.Write(", 'UpZ' : " & StringToInt(Waypoints(x, y, 8)))
+                ' the parser's result and never pass through z. They are written with the invariant
+                ' culture, so the decimal mark is always the '.' that Python needs.
+                write.Write("                {'PosX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 0)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'PosY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 1)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'PosZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 2)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 3)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 4)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 5)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 6)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 7)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 8)), Globalization.CultureInfo.InvariantCulture))
                 write.Write("},") : write.WriteLine()
             Next
             write.Write("        ]") : write.WriteLine()
