@@ -159,25 +159,25 @@ Public Class Form1
             End If
             ' z is an Integer, so the parsed value is rounded on assignment; "02,400" parses to
             ' 2.4 and is written as 2.
-            If OnlyUndockWhenNeeded(x, 1) = True Then : z = StringToInt(OnlyUndockWhenNeeded(x, 0)) : Else : z = 0 : End If
+            If OnlyUndockWhenNeeded(x, 1) = True Then : z = StringToNumber(OnlyUndockWhenNeeded(x, 0)) : Else : z = 0 : End If
 
             write.Write("        iOnlyUndockWhenNeeded = " & z) : write.WriteLine()
-            If ProtectionShieldPowerPerSecond(x, 1) = True Then : z = StringToInt(ProtectionShieldPowerPerSecond(x, 0)) : Else : z = 0 : End If
+            If ProtectionShieldPowerPerSecond(x, 1) = True Then : z = StringToNumber(ProtectionShieldPowerPerSecond(x, 0)) : Else : z = 0 : End If
             write.Write("        iProtectionShieldPowerPerSecond = " & z) : write.WriteLine()
             write.Write("        Waypoints = [") : write.WriteLine()
             For y = 1 To NumWaypoints(x)
                 ' Waypoint values keep their fraction because they are concatenated straight from
                 ' the parser's result and never pass through z. They are written with the invariant
                 ' culture, so the decimal mark is always the '.' that Python needs.
-                write.Write("                {'PosX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 0)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'PosY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 1)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'PosZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 2)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'FwdX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 3)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'FwdY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 4)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'FwdZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 5)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'UpX' : " & Convert.ToString(StringToInt(Waypoints(x, y, 6)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'UpY' : " & Convert.ToString(StringToInt(Waypoints(x, y, 7)), Globalization.CultureInfo.InvariantCulture))
-                write.Write(", 'UpZ' : " & Convert.ToString(StringToInt(Waypoints(x, y, 8)), Globalization.CultureInfo.InvariantCulture))
+                write.Write("                {'PosX' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 0)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'PosY' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 1)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'PosZ' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 2)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdX' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 3)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdY' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 4)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'FwdZ' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 5)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpX' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 6)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpY' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 7)), Globalization.CultureInfo.InvariantCulture))
+                write.Write(", 'UpZ' : " & Convert.ToString(StringToNumber(Waypoints(x, y, 8)), Globalization.CultureInfo.InvariantCulture))
                 write.Write("},") : write.WriteLine()
             Next
             write.Write("        ]") : write.WriteLine()
@@ -278,7 +278,7 @@ Public Class Form1
     ''' character, such as '+' or a space, is skipped. Example: "01,000" and "01.000" give 0*10 +
     ''' 1*1 + 0*0.1 + 0*0.01 + 0*0.001 = 1, and "-12,5" gives -12.5.
     ''' </summary>
-    Function StringToInt(ByVal Text As String)
+    Function StringToNumber(ByVal Text As String)
         Dim store(20) As Integer
         Dim i, num, tmp, count As Object
         Dim code As Integer
@@ -321,7 +321,7 @@ Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MessageBox.Show("Are you shure you want to add/modify this waypoint? - You wont be able to undo this step!", "Are you shure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
             If MaskedTextBox2.MaskCompleted And MaskedTextBox3.MaskCompleted And MaskedTextBox4.MaskCompleted And MaskedTextBox5.MaskCompleted And MaskedTextBox6.MaskCompleted And MaskedTextBox7.MaskCompleted And MaskedTextBox8.MaskCompleted And MaskedTextBox9.MaskCompleted And MaskedTextBox10.MaskCompleted Then                ' Checks if all values are filled out
-                If StringToInt(MaskedTextBox2.Text) = 0 And StringToInt(MaskedTextBox3.Text) = 0 And StringToInt(MaskedTextBox4.Text) = 0 And StringToInt(MaskedTextBox5.Text) = 0 And StringToInt(MaskedTextBox6.Text) = 0 And StringToInt(MaskedTextBox7.Text) = 0 And StringToInt(MaskedTextBox8.Text) = 0 And StringToInt(MaskedTextBox9.Text) = 0 And StringToInt(MaskedTextBox10.Text) = 0 Then                    ' Checks if its not all 0,0,...
+                If StringToNumber(MaskedTextBox2.Text) = 0 And StringToNumber(MaskedTextBox3.Text) = 0 And StringToNumber(MaskedTextBox4.Text) = 0 And StringToNumber(MaskedTextBox5.Text) = 0 And StringToNumber(MaskedTextBox6.Text) = 0 And StringToNumber(MaskedTextBox7.Text) = 0 And StringToNumber(MaskedTextBox8.Text) = 0 And StringToNumber(MaskedTextBox9.Text) = 0 And StringToNumber(MaskedTextBox10.Text) = 0 Then                    ' Checks if its not all 0,0,...
                     Call errorwin() : Exit Sub : End If
                 Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 0) = MaskedTextBox2.Text : Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 1) = MaskedTextBox3.Text : Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 2) = MaskedTextBox4.Text
                 Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 3) = MaskedTextBox5.Text : Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 4) = MaskedTextBox6.Text : Waypoints(NumericUpDown3.Value, NumericUpDown1.Value, 5) = MaskedTextBox7.Text

@@ -1,14 +1,14 @@
 Public Class DecimalMarkTests
     <Fact>
-    Public Sub StringToIntReadsCommaOrPointSignsAndWholeNumbers()
+    Public Sub StringToNumberReadsCommaOrPointSignsAndWholeNumbers()
         Dim form As New Form1()
-        Assert.Equal(12.5, form.StringToInt("+012,50"))
-        Assert.Equal(12.5, form.StringToInt("+012.50"))
-        Assert.Equal(1.0, form.StringToInt("01.000"))
-        Assert.Equal(-0.25, form.StringToInt("-0.250"))
-        Assert.Equal(12.0, form.StringToInt("1-2"))
-        Assert.Equal(7.5, form.StringToInt("+ 7.5"))
-        Assert.Equal(50.0, form.StringToInt("0050"))
+        Assert.Equal(12.5, form.StringToNumber("+012,50"))
+        Assert.Equal(12.5, form.StringToNumber("+012.50"))
+        Assert.Equal(1.0, form.StringToNumber("01.000"))
+        Assert.Equal(-0.25, form.StringToNumber("-0.250"))
+        Assert.Equal(12.0, form.StringToNumber("1-2"))
+        Assert.Equal(7.5, form.StringToNumber("+ 7.5"))
+        Assert.Equal(50.0, form.StringToNumber("0050"))
         form.Dispose()
     End Sub
 
